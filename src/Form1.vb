@@ -1,0 +1,174 @@
+Imports System.IO
+
+Public Class Form1
+
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        UpdateFileListTwo()
+        UpdateFileListOne()
+    End Sub
+
+    Private Sub UpdateFileList(ByVal objListView As Object, ByVal DirectoryName As Object)
+        Dim dirInfo As New DirectoryInfo(DirectoryName)
+        If dirInfo.Exists Then
+            Dim dirFiles() As FileInfo
+            dirFiles = dirInfo.GetFiles("*.*", SearchOption.TopDirectoryOnly)
+            objListView.Items.Clear()
+            For Each fileI As FileInfo In dirFiles
+                With objListView.Items.Add(fileI.Name)
+                    'http://www.csharp-station.com/Tutorials/lesson12.aspx
+                    Dim objFileInfo As FileVersionInfo = FileVersionInfo.GetVersionInfo(fileI.FullName)
+                    .SubItems.Add(objFileInfo.FileVersion)
+                    ' 1234567 shows as "1,234,567" with the culture's separator. A zero-length
+                    ' file shows blank, because "#" prints no digit for 0.
+                    .SubItems.Add(fileI.Length.ToString("#,#"))
+                    .SubItems.Add(fileI.LastWriteTime.ToShortDateString)
+                    ' "?" stays until a compare fills in the status.
+                    .SubItems.Add("?")
+                End With
+            Next
+        Else
+            MsgBox("'" & DirectoryName & "' directory doesnt exist", MsgBoxStyle.Critical)
+        End If
+    End Sub
+
+    Private Sub UpdateFileListOne()
+        UpdateFileList(ListVFilesOne, txtFolderOne.Text)
+    End Sub
+
+    Private Sub UpdateFileListTwo()
+        UpdateFileList(ListVFilesTwo, txtFolderTwo.Text)
+    End Sub
+
+
+    Private Sub txtFolderOne_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtFolderOne.KeyPress
+        ' 13 is the Enter key, so typing only reloads when Enter is pressed.
+        If Asc(e.KeyChar) = 13 Then
+            UpdateFileListOne()
+        End If
+    End Sub
+
+    Private Sub txtFolderTwo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtFolderTwo.KeyPress
+        If Asc(e.KeyChar) = 13 Then
+            UpdateFileListTwo()
+        End If
+    End Sub
+
+    Private Sub BtnChooseFolderOne_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnChooseFolderOne.Click
+        ' http://www.homeandlearn.co.uk/NET/nets11p3.html
+        FolderBrowserDialog1.SelectedPath = txtFolderOne.Text
+        If FolderBrowserDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            txtFolderOne.Text = FolderBrowserDialog1.SelectedPath
+            UpdateFileListOne()
+        End If
+    End Sub
+
+    Private Sub BtnChooseFolderTwo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnChooseFolderTwo.Click
+        ' http://www.homeandlearn.co.uk/NET/nets11p3.html
+        FolderBrowserDialog1.SelectedPath = txtFolderTwo.Text
+        If FolderBrowserDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            txtFolderTwo.Text = FolderBrowserDialog1.SelectedPath
+            UpdateFileListTwo()
+        End If
+    End Sub
+
+    Private Sub ListVFilesTwo_SizeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListVFilesTwo.SizeChanged
+        ' Column 0 takes the width left over after the other four columns and a 25 px margin.
+        ListVFilesTwo.Columns(0).Width = ListVFilesTwo.Width - ListVFilesTwo.Columns(1).Width - ListVFilesTwo.Columns(2).Width - ListVFilesTwo.Columns(3).Width - ListVFilesTwo.Columns(4).Width - 25
+    End Sub
+
+    Private Sub ListVFilesOne_SizeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListVFilesOne.SizeChanged
+        ' For example, 444 - (85+85+75+80) - 25 = 94 px for Name.
+        ListVFilesOne.Columns(0).Width = ListVFilesOne.Width - ListVFilesOne.Columns(1).Width - ListVFilesOne.Columns(2).Width - ListVFilesOne.Columns(3).Width - ListVFilesOne.Columns(4).Width - 25
+    End Sub
+
+    Private Sub BtnCompareRightfiles_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCompareRightfiles.Click
+        ' rigth files x Left files
+        CompareFilesInTwoFoldes(txtFolderTwo.Text, ListVFilesTwo, txtFolderOne.Text)
+    End Sub
+
+    Private Sub BtnCompareLeftfiles_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCompareLeftfiles.Click
+        ' left files x Right files 
+        CompareFilesInTwoFoldes(txtFolderOne.Text, ListVFilesOne, txtFolderTwo.Text)
+    End Sub
+
+    ''' <summary>
+    ''' Rebuilds only the first folder's list. Each name is coloured by status: green is OK, red
+    ''' differs, blue is missing from the second folder.
+    ''' </summary>
+    Private Sub CompareFilesInTwoFoldes(ByVal txtFolderOne As String, ByVal objListViewOne As ListView, ByVal TxtFolderTwo As String)
+        Dim dirInfoOne As New DirectoryInfo(txtFolderOne)
+        If dirInfoOne.Exists Then
+            Dim dirFilesOne() As FileInfo
+            dirFilesOne = dirInfoOne.GetFiles("*.*", SearchOption.TopDirectoryOnly)
+            objListViewOne.Items.Clear()
+            For Each fileIOne As FileInfo In dirFilesOne
+                With objListViewOne.Items.Add(fileIOne.Name)
+                    'http://www.csharp-station.com/Tutorials/lesson12.aspx
+                    Dim objFileInfoOne As FileVersionInfo = FileVersionInfo.GetVersionInfo(fileIOne.FullName)
+                    .SubItems.Add(objFileInfoOne.FileVersion)
+                    .SubItems.Add(fileIOne.Length.ToString("#,#"))
+                    .SubItems.Add(fileIOne.LastWriteTime.ToShortDateString)
+                    ' Only a file with the same name, directly inside the second folder, is looked
+                    ' up.
+                    Dim objFileInfoTwo As New FileInfo(TxtFolderTwo & "\" & fileIOne.Name)
+                    Dim fileExist As Boolean = objFileInfoTwo.Exists
+                    Dim fileSizesDiff As Boolean = False
+                    Dim fileVersionDiff As Boolean = False
+                    If fileExist Then
+                        ' Despite the name, True here means the two lengths are equal.
+                        fileSizesDiff = fileIOne.Length = objFileInfoTwo.Length
+                        Dim objFileInfoTwoVersion As FileVersionInfo = FileVersionInfo.GetVersionInfo(objFileInfoTwo.FullName)
+                        ' Files without a version resource give Nothing. VB string equality treats
+                        ' Nothing as "", so two unversioned files count as the same version.
+                        fileVersionDiff = objFileInfoOne.FileVersion = objFileInfoTwoVersion.FileVersion
+                        Dim Diff As String = ""
+                        ' Diff can become "Version", " Size" (with a leading space) or "Version
+                        ' Size".
+                        If Not fileVersionDiff Then Diff = "Version"
+                        If Not fileSizesDiff Then Diff = Diff & " Size"
+                        If Diff = "" Then
+                            .SubItems.Add("OK")
+                            .SubItems(0).ForeColor = Color.Green
+                        Else
+                            .SubItems.Add(Diff)
+                            .SubItems(0).ForeColor = Color.Red
+                        End If
+                    Else
+                        .SubItems.Add("No Exists")
+                        .SubItems(0).ForeColor = Color.Blue
+                    End If
+                End With
+            Next
+        Else
+            MsgBox("'" & txtFolderOne & "' directory doesnt exist", MsgBoxStyle.Critical)
+        End If
+    End Sub
+
+
+    Public Function CompareTwoFiles(ByVal objFileOne As FileInfo, ByVal objFileTwo As FileInfo) As Boolean
+        Dim fstream1 As FileStream
+        Dim fstream2 As FileStream
+        Dim sz1, sz2 As Integer
+        Dim iscmp As Boolean = False
+        ' If either file is missing, neither is opened and the result is False.
+        If (objFileOne.Exists) And (objFileTwo.Exists) Then
+            fstream1 = objFileOne.OpenRead
+            fstream2 = objFileTwo.OpenRead
+            ' Files of different length are never read and return False.
+            If fstream1.Length = fstream2.Length Then
+                Do
+                    sz1 = fstream1.ReadByte()
+                    sz2 = fstream2.ReadByte()
+                Loop While (sz1 = sz2) And (sz1 <> -1)
+                ' The loop stops at the first differing byte or at the end. The files match only
+                ' if both streams hit end-of-file (-1) together, which equal lengths make the only
+                ' way to finish without a mismatch.
+                iscmp = (sz1 = -1) And (sz2 = -1)
+            End If
+            fstream1.Close()
+            fstream2.Close()
+        End If
+        Return iscmp
+    End Function
+
+End Class
