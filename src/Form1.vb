@@ -7,7 +7,7 @@ Public Class Form1
         UpdateFileListOne()
     End Sub
 
-    Private Sub UpdateFileList(ByVal objListView As Object, ByVal DirectoryName As Object)
+    Private Sub UpdateFileList(ByVal objListView As ListView, ByVal DirectoryName As Object)
         Dim dirInfo As New DirectoryInfo(DirectoryName)
         If dirInfo.Exists Then
             Dim dirFiles() As FileInfo

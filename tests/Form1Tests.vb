@@ -1,0 +1,88 @@
+Public Class Form1Tests
+
+    Private Shared Function MakeFolder(ByVal ParamArray sizes() As Object) As String
+        ' sizes holds pairs of a file name and its length in bytes.
+        Dim folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        Directory.CreateDirectory(folder)
+        For i As Integer = 0 To sizes.Length - 1 Step 2
+            File.WriteAllBytes(Path.Combine(folder, sizes(i)), New Byte(sizes(i + 1) - 1) {})
+        Next
+        Return folder
+    End Function
+
+    ' Shows Form1 as the program does, so that Form1_Load lists both folders.
+    Private Shared Function ShowForm(ByVal left As String, ByVal right As String) As Form1
+        Dim form As New Form1()
+        form.Controls.Find("txtFolderOne", True)(0).Text = left
+        form.Controls.Find("txtFolderTwo", True)(0).Text = right
+        form.Show()
+        Return form
+    End Function
+
+    Private Shared Function Item(ByVal form As Form1, ByVal list As String, ByVal name As String) As ListViewItem
+        Return CType(form.Controls.Find(list, True)(0), ListView).Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = name)
+    End Function
+
+    <Fact>
+    Public Sub CompareTwoFiles_SameBytes_GivesTrue()
+        Dim folder As String = MakeFolder()
+        File.WriteAllText(Path.Combine(folder, "a"), "same bytes")
+        File.WriteAllText(Path.Combine(folder, "b"), "same bytes")
+        Using form As New Form1()
+            Assert.True(form.CompareTwoFiles(New FileInfo(Path.Combine(folder, "a")), New FileInfo(Path.Combine(folder, "b"))))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CompareTwoFiles_OneByteOtherLengthOrMissing_GivesFalse()
+        Dim folder As String = MakeFolder()
+        File.WriteAllText(Path.Combine(folder, "a"), "same bytes")
+        File.WriteAllText(Path.Combine(folder, "byte"), "same bytez")
+        File.WriteAllText(Path.Combine(folder, "long"), "same bytes!")
+        Dim a As New FileInfo(Path.Combine(folder, "a"))
+        Using form As New Form1()
+            Assert.False(form.CompareTwoFiles(a, New FileInfo(Path.Combine(folder, "byte"))))
+            Assert.False(form.CompareTwoFiles(a, New FileInfo(Path.Combine(folder, "long"))))
+            Assert.False(form.CompareTwoFiles(a, New FileInfo(Path.Combine(folder, "missing"))))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Load_ListsUnversionedAndEmptyFiles()
+        Dim folder As String = MakeFolder("data.bin", 1234, "empty.txt", 0)
+        Using form As Form1 = ShowForm(folder, MakeFolder())
+            Dim data As ListViewItem = Item(form, "ListVFilesOne", "data.bin")
+            Assert.Equal("1" & Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberGroupSeparator & "234", data.SubItems(2).Text)
+            Assert.Equal("?", data.SubItems(4).Text)
+            Dim empty As ListViewItem = Item(form, "ListVFilesOne", "empty.txt")
+            Assert.Equal("", empty.SubItems(2).Text)
+            Assert.Equal("?", empty.SubItems(4).Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CompareLeftFiles_MarksLeftListOnly()
+        Dim left As String = MakeFolder("same.txt", 10, "other.txt", 10, "only.txt", 3)
+        Dim right As String = MakeFolder("same.txt", 10, "other.txt", 20)
+        Using form As Form1 = ShowForm(left, right)
+            CType(form.Controls.Find("BtnCompareLeftfiles", True)(0), Button).PerformClick()
+            Assert.Equal("OK", Item(form, "ListVFilesOne", "same.txt").SubItems(4).Text)
+            Assert.Equal(Color.Green, Item(form, "ListVFilesOne", "same.txt").ForeColor)
+            Assert.Equal(" Size", Item(form, "ListVFilesOne", "other.txt").SubItems(4).Text)
+            Assert.Equal(Color.Red, Item(form, "ListVFilesOne", "other.txt").ForeColor)
+            Assert.Equal("No Exists", Item(form, "ListVFilesOne", "only.txt").SubItems(4).Text)
+            Assert.Equal(Color.Blue, Item(form, "ListVFilesOne", "only.txt").ForeColor)
+            Assert.Equal("?", Item(form, "ListVFilesTwo", "other.txt").SubItems(4).Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CompareRightFiles_RebuildsRightListAgainstLeftFolder()
+        Using form As Form1 = ShowForm(MakeFolder("same.txt", 10), MakeFolder("same.txt", 10, "extra.txt", 1))
+            CType(form.Controls.Find("BtnCompareRightfiles", True)(0), Button).PerformClick()
+            Assert.Equal("OK", Item(form, "ListVFilesTwo", "same.txt").SubItems(4).Text)
+            Assert.Equal("No Exists", Item(form, "ListVFilesTwo", "extra.txt").SubItems(4).Text)
+        End Using
+    End Sub
+
+End Class
