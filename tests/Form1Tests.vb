@@ -23,28 +23,24 @@ Public Class Form1Tests
         Return CType(form.Controls.Find(list, True)(0), ListView).Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = name)
     End Function
 
+    Private Shared Function CompareTwoFiles(ByVal folder As String, ByVal one As String, ByVal two As String) As Boolean
+        Using form As New Form1()
+            Return form.CompareTwoFiles(New FileInfo(Path.Combine(folder, one)), New FileInfo(Path.Combine(folder, two)))
+        End Using
+    End Function
+
     <Fact>
     Public Sub CompareTwoFiles_SameBytes_GivesTrue()
-        Dim folder As String = MakeFolder()
-        File.WriteAllText(Path.Combine(folder, "a"), "same bytes")
-        File.WriteAllText(Path.Combine(folder, "b"), "same bytes")
-        Using form As New Form1()
-            Assert.True(form.CompareTwoFiles(New FileInfo(Path.Combine(folder, "a")), New FileInfo(Path.Combine(folder, "b"))))
-        End Using
+        Assert.True(CompareTwoFiles(MakeFolder("a", 10, "b", 10), "a", "b"))
     End Sub
 
     <Fact>
     Public Sub CompareTwoFiles_OneByteOtherLengthOrMissing_GivesFalse()
-        Dim folder As String = MakeFolder()
-        File.WriteAllText(Path.Combine(folder, "a"), "same bytes")
-        File.WriteAllText(Path.Combine(folder, "byte"), "same bytez")
-        File.WriteAllText(Path.Combine(folder, "long"), "same bytes!")
-        Dim a As New FileInfo(Path.Combine(folder, "a"))
-        Using form As New Form1()
-            Assert.False(form.CompareTwoFiles(a, New FileInfo(Path.Combine(folder, "byte"))))
-            Assert.False(form.CompareTwoFiles(a, New FileInfo(Path.Combine(folder, "long"))))
-            Assert.False(form.CompareTwoFiles(a, New FileInfo(Path.Combine(folder, "missing"))))
-        End Using
+        Dim folder As String = MakeFolder("a", 10, "long", 11)
+        File.WriteAllBytes(Path.Combine(folder, "byte"), New Byte() {0, 0, 0, 0, 0, 0, 0, 0, 0, 1})
+        Assert.False(CompareTwoFiles(folder, "a", "byte"))
+        Assert.False(CompareTwoFiles(folder, "a", "long"))
+        Assert.False(CompareTwoFiles(folder, "a", "missing"))
     End Sub
 
     <Fact>
