@@ -8,8 +8,8 @@ Public Class Form1
     End Sub
 
     Private Sub UpdateFileList(ByVal objListView As ListView, ByVal DirectoryName As Object)
-        Dim dirInfo As New DirectoryInfo(DirectoryName)
-        If dirInfo.Exists Then
+        If Directory.Exists(DirectoryName) Then
+            Dim dirInfo As New DirectoryInfo(DirectoryName)
             Dim dirFiles() As FileInfo
             dirFiles = dirInfo.GetFiles("*.*", SearchOption.TopDirectoryOnly)
             objListView.Items.Clear()
@@ -96,8 +96,8 @@ Public Class Form1
     ''' differs, blue is missing from the second folder.
     ''' </summary>
     Private Sub CompareFilesInTwoFoldes(ByVal txtFolderOne As String, ByVal objListViewOne As ListView, ByVal TxtFolderTwo As String)
-        Dim dirInfoOne As New DirectoryInfo(txtFolderOne)
-        If dirInfoOne.Exists Then
+        If Directory.Exists(txtFolderOne) Then
+            Dim dirInfoOne As New DirectoryInfo(txtFolderOne)
             Dim dirFilesOne() As FileInfo
             dirFilesOne = dirInfoOne.GetFiles("*.*", SearchOption.TopDirectoryOnly)
             objListViewOne.Items.Clear()
@@ -110,11 +110,11 @@ Public Class Form1
                     .SubItems.Add(fileIOne.LastWriteTime.ToShortDateString)
                     ' Only a file with the same name, directly inside the second folder, is looked
                     ' up.
-                    Dim objFileInfoTwo As New FileInfo(TxtFolderTwo & "\" & fileIOne.Name)
-                    Dim fileExist As Boolean = objFileInfoTwo.Exists
+                    Dim fileExist As Boolean = File.Exists(TxtFolderTwo & "\" & fileIOne.Name)
                     Dim fileSizesDiff As Boolean = False
                     Dim fileVersionDiff As Boolean = False
                     If fileExist Then
+                        Dim objFileInfoTwo As New FileInfo(TxtFolderTwo & "\" & fileIOne.Name)
                         ' Despite the name, True here means the two lengths are equal.
                         fileSizesDiff = fileIOne.Length = objFileInfoTwo.Length
                         Dim objFileInfoTwoVersion As FileVersionInfo = FileVersionInfo.GetVersionInfo(objFileInfoTwo.FullName)
@@ -147,26 +147,29 @@ Public Class Form1
 
     Public Function CompareTwoFiles(ByVal objFileOne As FileInfo, ByVal objFileTwo As FileInfo) As Boolean
         Dim fstream1 As FileStream
-        Dim fstream2 As FileStream
+        Dim fstream2 As FileStream = Nothing
         Dim sz1, sz2 As Integer
         Dim iscmp As Boolean = False
         ' If either file is missing, neither is opened and the result is False.
         If (objFileOne.Exists) And (objFileTwo.Exists) Then
             fstream1 = objFileOne.OpenRead
-            fstream2 = objFileTwo.OpenRead
-            ' Files of different length are never read and return False.
-            If fstream1.Length = fstream2.Length Then
-                Do
-                    sz1 = fstream1.ReadByte()
-                    sz2 = fstream2.ReadByte()
-                Loop While (sz1 = sz2) And (sz1 <> -1)
-                ' The loop stops at the first differing byte or at the end. The files match only
-                ' if both streams hit end-of-file (-1) together, which equal lengths make the only
-                ' way to finish without a mismatch.
-                iscmp = (sz1 = -1) And (sz2 = -1)
-            End If
-            fstream1.Close()
-            fstream2.Close()
+            Try
+                fstream2 = objFileTwo.OpenRead
+                ' Files of different length are never read and return False.
+                If fstream1.Length = fstream2.Length Then
+                    Do
+                        sz1 = fstream1.ReadByte()
+                        sz2 = fstream2.ReadByte()
+                    Loop While (sz1 = sz2) And (sz1 <> -1)
+                    ' The loop stops at the first differing byte or at the end. The files match only
+                    ' if both streams hit end-of-file (-1) together, which equal lengths make the only
+                    ' way to finish without a mismatch.
+                    iscmp = (sz1 = -1) And (sz2 = -1)
+                End If
+            Finally
+                fstream1.Close()
+                If fstream2 IsNot Nothing Then fstream2.Close()
+            End Try
         End If
         Return iscmp
     End Function

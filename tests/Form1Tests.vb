@@ -23,6 +23,22 @@ Public Class Form1Tests
         Return CType(form.Controls.Find(list, True)(0), ListView).Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = name)
     End Function
 
+    ' Runs the action, closing each message box that it opens, and gives how many opened.
+    Private Shared Function MessageBoxesShown(ByVal action As Action) As Integer
+        Dim shown As Integer = 0
+        Using timer As New Timer With {.Interval = 200}
+            AddHandler timer.Tick, Sub()
+                                       For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) Not TypeOf f Is Form1).ToList()
+                                           shown += 1
+                                           box.Close()
+                                       Next
+                                   End Sub
+            timer.Start()
+            action()
+        End Using
+        Return shown
+    End Function
+
     Private Shared Function CompareTwoFiles(ByVal folder As String, ByVal one As String, ByVal two As String) As Boolean
         Using form As New Form1()
             Return form.CompareTwoFiles(New FileInfo(Path.Combine(folder, one)), New FileInfo(Path.Combine(folder, two)))
@@ -53,6 +69,15 @@ Public Class Form1Tests
             Dim empty As ListViewItem = Item(form, "ListVFilesOne", "empty.txt")
             Assert.Equal("", empty.SubItems(2).Text)
             Assert.Equal("?", empty.SubItems(4).Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EmptyFolderBox_ShowsNotFoundMessage()
+        Dim form As Form1 = Nothing
+        Assert.Equal(1, MessageBoxesShown(Sub() form = ShowForm("", MakeFolder())))
+        Using form
+            Assert.Equal(1, MessageBoxesShown(Sub() CType(form.Controls.Find("BtnCompareLeftfiles", True)(0), Button).PerformClick()))
         End Using
     End Sub
 
