@@ -111,21 +111,20 @@ Public Class Form1
                     ' Only a file with the same name, directly inside the second folder, is looked
                     ' up.
                     Dim fileExist As Boolean = File.Exists(TxtFolderTwo & "\" & fileIOne.Name)
-                    Dim fileSizesDiff As Boolean = False
-                    Dim fileVersionDiff As Boolean = False
+                    Dim fileSizesEqual As Boolean = False
+                    Dim fileVersionsEqual As Boolean = False
                     If fileExist Then
                         Dim objFileInfoTwo As New FileInfo(TxtFolderTwo & "\" & fileIOne.Name)
-                        ' Despite the name, True here means the two lengths are equal.
-                        fileSizesDiff = fileIOne.Length = objFileInfoTwo.Length
+                        fileSizesEqual = fileIOne.Length = objFileInfoTwo.Length
                         Dim objFileInfoTwoVersion As FileVersionInfo = FileVersionInfo.GetVersionInfo(objFileInfoTwo.FullName)
                         ' Files without a version resource give Nothing. VB string equality treats
                         ' Nothing as "", so two unversioned files count as the same version.
-                        fileVersionDiff = objFileInfoOne.FileVersion = objFileInfoTwoVersion.FileVersion
+                        fileVersionsEqual = objFileInfoOne.FileVersion = objFileInfoTwoVersion.FileVersion
                         Dim Diff As String = ""
                         ' Diff can become "Version", " Size" (with a leading space) or "Version
                         ' Size".
-                        If Not fileVersionDiff Then Diff = "Version"
-                        If Not fileSizesDiff Then Diff = Diff & " Size"
+                        If Not fileVersionsEqual Then Diff = "Version"
+                        If Not fileSizesEqual Then Diff = Diff & " Size"
                         If Diff = "" Then
                             .SubItems.Add("OK")
                             .SubItems(0).ForeColor = Color.Green
