@@ -41,14 +41,14 @@ Public Class Form1
 
 
     Private Sub txtFolderOne_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtFolderOne.KeyPress
-        ' 13 is the Enter key, so typing only reloads when Enter is pressed.
-        If Asc(e.KeyChar) = 13 Then
+        ' Typing only reloads when Enter is pressed.
+        If Asc(e.KeyChar) = Keys.Enter Then
             UpdateFileListOne()
         End If
     End Sub
 
     Private Sub txtFolderTwo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtFolderTwo.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             UpdateFileListTwo()
         End If
     End Sub
