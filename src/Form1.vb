@@ -16,8 +16,8 @@ Public Class Form1
             For Each fileI As FileInfo In dirFiles
                 With objListView.Items.Add(fileI.Name)
                     'http://www.csharp-station.com/Tutorials/lesson12.aspx
-                    Dim objFileInfo As FileVersionInfo = FileVersionInfo.GetVersionInfo(fileI.FullName)
-                    .SubItems.Add(objFileInfo.FileVersion)
+                    Dim objFileVersion As FileVersionInfo = FileVersionInfo.GetVersionInfo(fileI.FullName)
+                    .SubItems.Add(objFileVersion.FileVersion)
                     ' 1234567 shows as "1,234,567" with the culture's separator. A zero-length
                     ' file shows blank, because "#" prints no digit for 0.
                     .SubItems.Add(fileI.Length.ToString("#,#"))
@@ -104,8 +104,8 @@ Public Class Form1
             For Each fileIOne As FileInfo In dirFilesOne
                 With objListViewOne.Items.Add(fileIOne.Name)
                     'http://www.csharp-station.com/Tutorials/lesson12.aspx
-                    Dim objFileInfoOne As FileVersionInfo = FileVersionInfo.GetVersionInfo(fileIOne.FullName)
-                    .SubItems.Add(objFileInfoOne.FileVersion)
+                    Dim objFileVersionOne As FileVersionInfo = FileVersionInfo.GetVersionInfo(fileIOne.FullName)
+                    .SubItems.Add(objFileVersionOne.FileVersion)
                     .SubItems.Add(fileIOne.Length.ToString("#,#"))
                     .SubItems.Add(fileIOne.LastWriteTime.ToShortDateString)
                     ' Only a file with the same name, directly inside the second folder, is looked
@@ -116,10 +116,10 @@ Public Class Form1
                     If fileExist Then
                         Dim objFileInfoTwo As New FileInfo(TxtFolderTwo & "\" & fileIOne.Name)
                         fileSizesEqual = fileIOne.Length = objFileInfoTwo.Length
-                        Dim objFileInfoTwoVersion As FileVersionInfo = FileVersionInfo.GetVersionInfo(objFileInfoTwo.FullName)
+                        Dim objFileVersionTwo As FileVersionInfo = FileVersionInfo.GetVersionInfo(objFileInfoTwo.FullName)
                         ' Files without a version resource give Nothing. VB string equality treats
                         ' Nothing as "", so two unversioned files count as the same version.
-                        fileVersionsEqual = objFileInfoOne.FileVersion = objFileInfoTwoVersion.FileVersion
+                        fileVersionsEqual = objFileVersionOne.FileVersion = objFileVersionTwo.FileVersion
                         Dim Diff As String = ""
                         ' Diff can become "Version", " Size" (with a leading space) or "Version
                         ' Size".
