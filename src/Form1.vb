@@ -147,8 +147,8 @@ Public Class Form1
     Public Function CompareTwoFiles(ByVal objFileOne As FileInfo, ByVal objFileTwo As FileInfo) As Boolean
         Dim fstream1 As FileStream
         Dim fstream2 As FileStream = Nothing
-        Dim sz1, sz2 As Integer
-        Dim iscmp As Boolean = False
+        Dim byte1, byte2 As Integer
+        Dim filesEqual As Boolean = False
         ' If either file is missing, neither is opened and the result is False.
         If (objFileOne.Exists) And (objFileTwo.Exists) Then
             fstream1 = objFileOne.OpenRead
@@ -157,20 +157,20 @@ Public Class Form1
                 ' Files of different length are never read and return False.
                 If fstream1.Length = fstream2.Length Then
                     Do
-                        sz1 = fstream1.ReadByte()
-                        sz2 = fstream2.ReadByte()
-                    Loop While (sz1 = sz2) And (sz1 <> -1)
+                        byte1 = fstream1.ReadByte()
+                        byte2 = fstream2.ReadByte()
+                    Loop While (byte1 = byte2) And (byte1 <> -1)
                     ' The loop stops at the first differing byte or at the end. The files match only
                     ' if both streams hit end-of-file (-1) together, which equal lengths make the only
                     ' way to finish without a mismatch.
-                    iscmp = (sz1 = -1) And (sz2 = -1)
+                    filesEqual = (byte1 = -1) And (byte2 = -1)
                 End If
             Finally
                 fstream1.Close()
                 If fstream2 IsNot Nothing Then fstream2.Close()
             End Try
         End If
-        Return iscmp
+        Return filesEqual
     End Function
 
 End Class
