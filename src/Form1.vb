@@ -83,21 +83,21 @@ Public Class Form1
 
     Private Sub BtnCompareRightfiles_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCompareRightfiles.Click
         ' rigth files x Left files
-        CompareFilesInTwoFoldes(txtFolderTwo.Text, ListVFilesTwo, txtFolderOne.Text)
+        CompareFilesInTwoFolders(txtFolderTwo.Text, ListVFilesTwo, txtFolderOne.Text)
     End Sub
 
     Private Sub BtnCompareLeftfiles_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCompareLeftfiles.Click
         ' left files x Right files 
-        CompareFilesInTwoFoldes(txtFolderOne.Text, ListVFilesOne, txtFolderTwo.Text)
+        CompareFilesInTwoFolders(txtFolderOne.Text, ListVFilesOne, txtFolderTwo.Text)
     End Sub
 
     ''' <summary>
     ''' Rebuilds only the first folder's list. Each name is coloured by status: green is OK, red
     ''' differs, blue is missing from the second folder.
     ''' </summary>
-    Private Sub CompareFilesInTwoFoldes(ByVal txtFolderOne As String, ByVal objListViewOne As ListView, ByVal TxtFolderTwo As String)
-        If Directory.Exists(txtFolderOne) Then
-            Dim dirInfoOne As New DirectoryInfo(txtFolderOne)
+    Private Sub CompareFilesInTwoFolders(ByVal DirectoryNameOne As String, ByVal objListViewOne As ListView, ByVal DirectoryNameTwo As String)
+        If Directory.Exists(DirectoryNameOne) Then
+            Dim dirInfoOne As New DirectoryInfo(DirectoryNameOne)
             Dim dirFilesOne() As FileInfo
             dirFilesOne = dirInfoOne.GetFiles("*.*", SearchOption.TopDirectoryOnly)
             objListViewOne.Items.Clear()
@@ -110,11 +110,11 @@ Public Class Form1
                     .SubItems.Add(fileIOne.LastWriteTime.ToShortDateString)
                     ' Only a file with the same name, directly inside the second folder, is looked
                     ' up.
-                    Dim fileExist As Boolean = File.Exists(TxtFolderTwo & "\" & fileIOne.Name)
+                    Dim fileExist As Boolean = File.Exists(DirectoryNameTwo & "\" & fileIOne.Name)
                     Dim fileSizesEqual As Boolean = False
                     Dim fileVersionsEqual As Boolean = False
                     If fileExist Then
-                        Dim objFileInfoTwo As New FileInfo(TxtFolderTwo & "\" & fileIOne.Name)
+                        Dim objFileInfoTwo As New FileInfo(DirectoryNameTwo & "\" & fileIOne.Name)
                         fileSizesEqual = fileIOne.Length = objFileInfoTwo.Length
                         Dim objFileVersionTwo As FileVersionInfo = FileVersionInfo.GetVersionInfo(objFileInfoTwo.FullName)
                         ' Files without a version resource give Nothing. VB string equality treats
@@ -139,7 +139,7 @@ Public Class Form1
                 End With
             Next
         Else
-            MsgBox("'" & txtFolderOne & "' directory doesnt exist", MsgBoxStyle.Critical)
+            MsgBox("'" & DirectoryNameOne & "' directory doesnt exist", MsgBoxStyle.Critical)
         End If
     End Sub
 
